@@ -1,0 +1,49 @@
+''' <summary>
+''' Test helper: starts the program's main form as My.Application does, and closes the message
+''' boxes that a step opens.
+''' </summary>
+Public Module App
+    ' The test assembly is an exe only so that it can be made the entry assembly, which
+    ' frmMain_Load reads and My.Application.Info takes the data folder from.
+    Sub Main()
+    End Sub
+
+    Friend ReadOnly Property Forms As Global.WindowsApplication1.My.MyProject.MyForms
+        Get
+            Return Global.WindowsApplication1.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Disposes the forms of an earlier test and shows a new main form, which runs frmMain_Load.</summary>
+    Function Load() As frmMain
+        If Reflection.Assembly.GetEntryAssembly() Is Nothing Then AppDomain.CurrentDomain.ExecuteAssembly(GetType(App).Assembly.Location)
+        With Forms
+            .frmMain = Nothing : .frmSynonyms = Nothing : .frmNOTES = Nothing : .frmCAVEAT = Nothing
+            .frmMasterOptions = Nothing : .frmOutput = Nothing : .frmSharedNames = Nothing : .frmOtherOptions = Nothing
+        End With
+        Forms.frmMain.Show()
+        Return Forms.frmMain
+    End Function
+
+    ''' <summary>Runs a step and returns the text of each message box it opened, closing each one.</summary>
+    Function Boxes(ByVal stepToRun As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim closer As New Timer With {.Interval = 50}
+        AddHandler closer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If f.GetType().Name = "MessageBoxForm" Then
+                        texts.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                        f.Close()
+                    End If
+                Next
+            End Sub
+        closer.Start()
+        Try
+            stepToRun()
+        Finally
+            closer.Dispose()
+        End Try
+        Return texts
+    End Function
+End Module
