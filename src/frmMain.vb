@@ -292,7 +292,8 @@ err_handler:
 		' codes.
 		If Err.Number = 0 Then
 			' Each pass appends the line read on the previous pass and then reads the next. The
-			' last line read before EOF is therefore appended after the loop.
+			' last line read before EOF is therefore appended after the loop, when the loop ran; a
+			' one-line file is already in Temp. nLines counts the lines before the last one.
 			Do While Not EOF(FileNumber)
 
 				If nLines = 0 Then
@@ -308,14 +309,14 @@ err_handler:
 
 			'the file DID exist when we did the first READ so we have to return whatever that read had found
 
-			Temp = Temp & vbCrLf & Line
+			If nLines > 0 Then Temp = Temp & vbCrLf & Line
 
 			'show it
 
 			frmNOTES.Show()
 			frmNOTES.txtUser.Text = Temp
 
-			frmNOTES.labNLines.Text = "this file, as read from the hard drive, contains " & CStr(nLines) & " lines"
+			frmNOTES.labNLines.Text = "this file, as read from the hard drive, contains " & CStr(nLines + 1) & " lines"
 
 			jkh = FileNumber
 			FileClose(jkh)
@@ -710,7 +711,7 @@ err_handler:
 				' Once the reduced pairs are used up, every species genus not yet matched is
 				' listed as having no family.
 				If family_genera_index >= nreduced Then
-					For irecs = genera_index To ngenera
+					For irecs = genera_index To ngenera - 1
 						no_family(icount) = fined(irecs)
 						icount = icount + 1
 					Next
@@ -1045,8 +1046,9 @@ err_handler:
 			err_string = "finding selected BOT"
 
 			' This is a linear scan for the first name not less than the typed prefix. It relies
-			' on saBOT being in ascending order under the same lowercase comparison.
-			For i = 0 To nBOTall - 1
+			' on saBOT being in ascending order under the same lowercase comparison. When none
+			' matches, the loop ends with i on the last name.
+			For i = 0 To nBOTall - 2
 
 				compare = LCase(Microsoft.VisualBasic.Left(saBOT(i), lll))
 
@@ -1086,7 +1088,7 @@ err_handler:
 
 			txtShowFamily.Text = tempBOT
 
-			handle_synonyms(saBOT(i))
+			handle_synonyms(txtBOT.Text)
 
 		End If
 
@@ -1507,8 +1509,10 @@ err_handler:
 
 				End If
 
-				If OK Then lstCOM.Item(iLC).Items.Add(saCOM(array_index))
-				i = i + 1
+				If OK Then
+					lstCOM.Item(iLC).Items.Add(saCOM(array_index))
+					i = i + 1
+				End If
 
 			End If
 
@@ -1711,19 +1715,20 @@ err_handler:
 
 		'COM List COMMONname
 
-		word = daCOM(0).c 'first name
+		word = ""
 		iunique_COM = 0
 
 		For ineed = 0 To 25
 			' ja counts the names per letter and gives the next free column in comARRAY.
 			ja(ineed) = 0 'init array of array of pointers
+			lstCOM.Item(ineed).Items.Clear()
 		Next
 
 		err_string = "eliminating common name duplicates"
 
 		' This relies on daCOM being sorted by common name so that duplicates are adjacent. Each
 		' new name is stored in its letter box, in comARRAY and in saCOM.
-		For icom = 1 To iDA - 1 'get all the sorted data, this procedure does not re-sort
+		For icom = 0 To iDA - 1 'get all the sorted data, this procedure does not re-sort
 
 			If daCOM(icom).c <> word Then
 
@@ -1771,7 +1776,7 @@ err_handler:
 		lstBOTall.Items.Clear()
 		err_string = "eliminating botanical name duplicates"
 
-		For icom = 1 To iDA - 1 'loop throught the data, always putting a NEW NAME into the list and not repeating the previous loop done
+		For icom = 0 To iDA - 1 'loop throught the data, always putting a NEW NAME into the list and not repeating the previous loop done
 
 			If daBOT(icom).b <> word Then
 
@@ -1806,7 +1811,7 @@ err_handler:
 
 		' This counts genus changes between neighbours, so saBOT must be sorted. For example,
 		' "acer a", "acer b", "alnus c" give 2.
-		For ibot = 1 To nBOTall - 1 'this MUST compare SEQUENTIAL differences, NOT SAVED differences
+		For ibot = 0 To nBOTall - 1 'this MUST compare SEQUENTIAL differences, NOT SAVED differences
 
 			iBOTspaceIndex = InStr(saBOT(ibot), " ") 'terminator space after genusname
 

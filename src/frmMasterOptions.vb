@@ -269,6 +269,7 @@ Public Class frmMasterOptions
         frmMain.fix_family_pair_files()
         getrawbytes(rawdata, filelen, data_len, data_start, reduced_family_list_filename)
         encrypt_to_outputfile(rawdata, data_len, data_start, "VelmeVan encrypted wood name, family botanical data, version 1.0.1", dataPath & "woodMASTERfamilygenera.plh")
+        frmMain.frmMain_Load(sender, e)
         MsgBox("done encrypting the family name data")
     End Sub
 
@@ -293,7 +294,7 @@ Public Class frmMasterOptions
         ' Only neighbouring entries are compared, so a duplicate is found only when the two
         ' records sit next to each other in daBOT. The loop reads i + 1, so it goes up to index
         ' iDA.
-        For i = 1 To iDA - 1
+        For i = 0 To iDA - 1
             If daBOT(i).b = daBOT(i + 1).b Then
                 ' When there is a "(", the text is compared only up to and including it, so
                 ' entries that differ only inside the brackets count as duplicates.

@@ -241,7 +241,7 @@ Public Class frmOutput
                 Do
                     partData(j) = woodArray(i).COM
                     j = j + 1
-                    If i >= nwoodArray - 2 Or testWood <> woodArray(i + 1).BOT Then Exit Do
+                    If i >= nwoodArray - 1 Or testWood <> woodArray(i + 1).BOT Then Exit Do
                     i = i + 1
                 Loop
 
@@ -279,7 +279,7 @@ Public Class frmOutput
                     partData(j) = woodArray(i).BOT
                     j = j + 1
                     ' This works the same way as the species grouping but compares common names.
-                    If i >= nwoodArray - 2 Or testWood <> woodArray(i + 1).COM Then Exit Do
+                    If i >= nwoodArray - 1 Or testWood <> woodArray(i + 1).COM Then Exit Do
                     i = i + 1
                 Loop
 

@@ -60,7 +60,7 @@ err0:
             arr2(i) = fg_pair(i).family
         Next
         QuickSortString(arr2, 0, nfg_pair - 1)
-        nUniqueFamilies = remove_dupes(arr2, nfg_pair - 1)
+        nUniqueFamilies = remove_dupes(arr2, nfg_pair)
 
         For i = 0 To nfg_pair - 1
             arr3(i) = fg_pair(i).genera

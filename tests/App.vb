@@ -25,6 +25,19 @@ Public Module App
         Return Forms.frmMain
     End Function
 
+    ''' <summary>Raises a control's event as the user's mouse or keyboard would, e.g. Raise(box, "OnClick", EventArgs.Empty).</summary>
+    Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    Sub PressEnter(ByVal box As TextBox)
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
+    End Sub
+
+    Function Items(ByVal list As ListBox) As String()
+        Return list.Items.Cast(Of String)().ToArray()
+    End Function
+
     ''' <summary>Runs a step and returns the text of each message box it opened, closing each one.</summary>
     Function Boxes(ByVal stepToRun As Action) As List(Of String)
         Dim texts As New List(Of String)
