@@ -1,5 +1,48 @@
 Public Class BotanicalTests
     <Fact>
+    Public Sub PickInTheFullListShowsFamilyAndSynonyms()
+        Dim f = App.Load()
+        f.txtBOT.Text = "ulmus "
+        f.lstBOTall.SelectedItem = "ulmus scabra"
+        Assert.Equal("ULMACEAE", f.txtShowFamily.Text)
+        Assert.Equal("ulmus scabra", f.txtBOT.Text)
+        Assert.True(f.imgShowCOM.Visible)
+        Assert.True(App.Forms.frmSynonyms.Visible)
+        Assert.Equal("ulmus scabra is a synonym for " & vbCrLf & "ulmus glabra" & vbCrLf & " which also has the following" & vbCrLf &
+                     "other synonyms:" & vbCrLf & "-----------------------------" & vbCrLf & "ulmus montana", App.Forms.frmSynonyms.txtSynonyms.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TypedNameIsLowerCasedAndSelected()
+        Dim f = App.Load()
+        f.txtBOT.Text = "Quercus Robur "
+        Assert.Equal("quercus robur", f.txtBOT.Text)
+        Assert.Equal("quercus robur", f.lstBOTall.SelectedItem)
+        Assert.Equal("FAGACEAE", f.txtShowFamily.Text)
+        Assert.Equal("quercus robur has the following synonyms:" & vbCrLf & "-----------------------------" & vbCrLf & "quercus pedunculata",
+                     App.Forms.frmSynonyms.txtSynonyms.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PointerShowsTheCommonNamesOfTheAcceptedName()
+        Dim f = App.Load()
+        f.lstBOTall.SelectedItem = "quercus pedunculata"
+        App.Raise(f.imgShowCOM, "OnClick", EventArgs.Empty)
+        Assert.True(f.lstCOM(26).Visible)
+        Assert.Equal({"English oak (UK)", "oak, English"}, App.Items(f.lstCOM(26)))
+        Assert.Equal("2", f.labNComs.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SynonymsNoShowsNoSynonymsWindow()
+        Dim f = App.Load()
+        f.radSynonymsNo.Checked = True
+        f.txtBOT.Text = "quercus robur"
+        Assert.Equal("FAGACEAE", f.txtShowFamily.Text)
+        Assert.False(App.Forms.frmSynonyms.Visible)
+    End Sub
+
+    <Fact>
     Public Sub SearchBotanicalNamesByButtonOrEnter()
         Dim f = App.Load()
         f.txtSearchBOT.Text = "ALBA"

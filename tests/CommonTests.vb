@@ -1,4 +1,56 @@
 Public Class CommonTests
+    Private Shared Function ClickCommonName(ByVal name As String) As frmMain
+        Dim f = App.Load()
+        f.txtCNFL.Text = Left(name, 1)
+        f.lstCOM(iLC).SelectedItem = name
+        App.Raise(f.lstCOM(iLC), "OnClick", EventArgs.Empty)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub TypedCommonNameIsSelectedInItsLetterList()
+        Dim f = App.Load()
+        f.txtCOM.Text = "wh"
+        Assert.Equal("W", f.txtCNFL.Text)
+        Assert.Equal("white ash", f.lstCOM(22).SelectedItem)
+        Assert.True(f.imgShowBOT.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ClickedCommonNameListsTheOtherNamesOfItsWoods()
+        Dim f = ClickCommonName("walnut")
+        Assert.Equal({"black walnut (USA)", "Circassian walnut (Turkey)", "English walnut", "walnut", "walnut, black", "walnut, English"}, App.Items(f.lstOtherCOM))
+        Assert.Equal("6", f.labNOtherComs.Text)
+        Assert.True(f.imgShowBOT.Visible)
+        ' a click on the list with nothing selected only tells the user
+        f.lstCOM(iLC).SelectedIndex = -1
+        Dim texts = App.Boxes(Sub() App.Raise(f.lstCOM(iLC), "OnClick", EventArgs.Empty))
+        Assert.Contains("impossible lack of common name in fill_otherCOM", Assert.Single(texts))
+    End Sub
+
+    <Fact>
+    Public Sub PointerListsTheBotanicalNamesOfTheCommonName()
+        Dim f = ClickCommonName("walnut")
+        App.Raise(f.imgShowBOT, "OnClick", EventArgs.Empty)
+        Assert.True(f.lstBOTsome.Visible)
+        Assert.Equal({"juglans nigra", "juglans regia"}, App.Items(f.lstBOTsome))
+        Assert.Equal("2", f.labNBots.Text)
+        f.lstBOTsome.SelectedItem = "juglans regia"
+        Assert.Equal("JUGLANDACEAE", f.txtShowFamily.Text)
+        Assert.Equal("juglans regia", f.txtBOT.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ClickedOtherCommonNameBecomesTheCommonName()
+        Dim f = ClickCommonName("walnut")
+        f.lstOtherCOM.SelectedItem = "English walnut"
+        Assert.Equal("English walnut", f.txtCOM.Text)
+        Assert.Equal("English walnut", f.lstCOM(4).SelectedItem)
+        Assert.Equal({"Circassian walnut (Turkey)", "English walnut", "walnut", "walnut, English"}, App.Items(f.lstOtherCOM))
+        Assert.True(f.lstBOTsome.Visible)
+        Assert.Empty(App.Items(f.lstBOTsome))
+    End Sub
+
     <Fact>
     Public Sub FirstLetterBoxSwitchesTheLetterList()
         Dim f = App.Load()

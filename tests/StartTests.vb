@@ -1,3 +1,5 @@
+Imports System.IO
+
 Public Class StartTests
     <Fact>
     Public Sub NormalStartShowsTheSampleData()
@@ -14,4 +16,89 @@ Public Class StartTests
         Dim f = App.Load()
         Assert.Equal("species <-> common names = 46,   common names = 43,   species = 24,   genera = 10,   families = 8", f.labUnique1.Text)
     End Sub
+
+    ' The start modes are chosen by the command line, so these tests start the program itself.
+
+    <Fact>
+    Public Sub MasterStartWritesTheCheckFiles()
+        Dim dir = CopyProgram(True)
+        Using p = Start(dir, "magic on")
+            Try
+                Assert.True(WaitFor(Function() Viewable("now running in MASTER mode")))
+                Assert.Equal({"pinus", "zelkova"}, File.ReadAllLines(dir & "nofamily.txt"))
+                Assert.Equal("", File.ReadAllText(dir & "synonyms IN DB.txt"))
+            Finally
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TestStartNeedsNoData()
+        Dim dir = CopyProgram(False)
+        Using p = Start(dir, "test")
+            Try
+                Assert.True(WaitFor(Function() Viewable("now running in TEST mode")))
+                Assert.False(p.HasExited)
+            Finally
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SecondStartShowsTheMessageInTheRunningCopy()
+        Dim dir = CopyProgram(False)
+        Using first = Start(dir, "test")
+            Try
+                Assert.True(WaitFor(Function() Viewable("now running in TEST mode")))
+                Assert.False(Viewable("""WindowsApplication1"""))
+                Using second = Start(dir, "test")
+                    Assert.True(second.WaitForExit(30000))
+                End Using
+                Assert.True(WaitFor(Function() Viewable("""WindowsApplication1""")))
+            Finally
+                first.Kill()
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Function CopyProgram(ByVal withData As Boolean) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+            Dim name = Path.GetFileName(f)
+            If name.StartsWith("WindowsApplication1.exe") OrElse name.StartsWith("System.") OrElse
+               (withData AndAlso (name.StartsWith("woodMASTER") OrElse name = "data caveats.txt")) Then File.Copy(f, dir & name)
+        Next
+        Return dir
+    End Function
+
+    Private Shared Function Start(ByVal dir As String, ByVal args As String) As Process
+        Return Process.Start(New ProcessStartInfo("mono", "WindowsApplication1.exe " & args) With {.WorkingDirectory = dir, .UseShellExecute = False})
+    End Function
+
+    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        For i = 1 To 120
+            If condition() Then Return True
+            Threading.Thread.Sleep(250)
+        Next
+        Return False
+    End Function
+
+    ''' <summary>True when a shown top-level window's title contains the text (read with xwininfo).</summary>
+    Private Shared Function Viewable(ByVal title As String) As Boolean
+        For Each line In XWinInfo("-root -children").Split(ChrW(10))
+            If line.Contains(title) AndAlso XWinInfo("-id " & line.Trim().Split(" "c)(0)).Contains("IsViewable") Then Return True
+        Next
+        Return False
+    End Function
+
+    Private Shared Function XWinInfo(ByVal args As String) As String
+        Using p = Process.Start(New ProcessStartInfo("xwininfo", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim text = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text
+        End Using
+    End Function
 End Class
