@@ -576,7 +576,7 @@ err_handler:
 
 					lines(irecs - 1) = "-,-"
 					lines(irecs) = temp(0) 'genera name --- the FAMILY names have already been stuck in here
-					For ib = 0 To nsecondpart
+					For ib = 0 To nsecondpart - 1
 						lines(irecs) = lines(irecs) & "," & isecondpart_list(ib)
 					Next
 
