@@ -21,6 +21,10 @@ Public Module App
             .frmMain = Nothing : .frmSynonyms = Nothing : .frmNOTES = Nothing : .frmCAVEAT = Nothing
             .frmMasterOptions = Nothing : .frmOutput = Nothing : .frmSharedNames = Nothing : .frmOtherOptions = Nothing
         End With
+        If boxCloser IsNot Nothing Then boxCloser.Dispose()
+        boxCloser = New Timer With {.Interval = 50}
+        AddHandler boxCloser.Tick, AddressOf CloseBoxes
+        boxCloser.Start()
         Forms.frmMain.Show()
         Return Forms.frmMain
     End Function
@@ -38,25 +42,24 @@ Public Module App
         Return list.Items.Cast(Of String)().ToArray()
     End Function
 
-    ''' <summary>Runs a step and returns the text of each message box it opened, closing each one.</summary>
+    ''' <summary>Runs a step and returns the text of each message box it opened.</summary>
     Function Boxes(ByVal stepToRun As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim closer As New Timer With {.Interval = 50}
-        AddHandler closer.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If f.GetType().Name = "MessageBoxForm" Then
-                        texts.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                        f.Close()
-                    End If
-                Next
-            End Sub
-        closer.Start()
-        Try
-            stepToRun()
-        Finally
-            closer.Dispose()
-        End Try
-        Return texts
+        shownBoxes.Clear()
+        stepToRun()
+        Return New List(Of String)(shownBoxes)
     End Function
+
+    ' Every message box is closed by this timer, so a step that opens one unexpectedly fails
+    ' its test instead of waiting for a click.
+    Private ReadOnly shownBoxes As New List(Of String)
+    <ThreadStatic> Private boxCloser As Timer
+
+    Private Sub CloseBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                shownBoxes.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.Close()
+            End If
+        Next
+    End Sub
 End Module

@@ -6,6 +6,31 @@ Public Class OutputTests
     Private Const Desktop = "c:/Users/zenrevan/Desktop/"
 
     <Fact>
+    Public Sub OutputFileOfEachType()
+        App.Load()
+        kUserType = usertype.MASTER
+        App.Forms.frmMasterOptions.Show()
+        App.Forms.frmMasterOptions.cmdFileOutputForm.PerformClick()
+        Dim o = App.Forms.frmOutput
+        Assert.True(o.Visible)
+        Dim types = {
+            (o.optType0, "woodnamedata1.txt", "ash, European = fraxinus excelsior", 46),
+            (o.optType1, "woodnamedata1.txt", "abies alba = fir, silver", 46),
+            (o.optType2, "woodnamedata1.csv", """ash, European"", fraxinus excelsior", 46),
+            (o.optType3, "woodnamedata1.csv", "abies alba,""fir, silver""", 46),
+            (o.optType4, "woodnamedata1.csv", "abies alba,""fir, silver"", pinaceae", 46),
+            (o.optType5, "woodnamedata1.csv", "abies alba,""fir, silver"",pinaceae,abies,alba", 46),
+            (o.optType6, "unique common names.txt", "ash, European", 43)}
+        For Each t In types
+            t.Item1.Checked = True
+            Assert.Equal({"done printing " & dataPath & t.Item2}, App.Boxes(Sub() o.cmdCreate.PerformClick()))
+            Dim lines = File.ReadAllLines(dataPath & t.Item2)
+            Assert.Equal(t.Item3, lines(0))
+            Assert.Equal(t.Item4, lines.Length)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub FinalDataSetGroupsEveryRow()
         App.Load()
         kUserType = usertype.MASTER
@@ -15,6 +40,8 @@ Public Class OutputTests
         o.txtGenus.Text = "juglans"
         o.txtWoodType.Text = "walnut"
         App.Boxes(Sub() o.cmdDataSetRaw.PerformClick())
+        Assert.Contains("juglans nigra = black walnut", File.ReadAllLines(Desktop & "walnut BOT.txt"))
+        Assert.Contains("<br>juglans regia = English walnut", File.ReadAllLines(Desktop & "_walnut BOTANICALS.htm"))
         App.Boxes(Sub() o.cmdDataSetFinal.PerformClick())
         Dim byBot = File.ReadAllText(Desktop & "WALNUT BY BOTANICAL.htm")
         Assert.Equal(3, Regex.Matches(byBot, "<tr>").Count)
