@@ -22,43 +22,43 @@ Public Class StartTests
     <Fact>
     Public Sub MasterStartWritesTheCheckFiles()
         Dim dir = CopyProgram(True)
-        Using p = Start(dir, "magic on")
-            Try
+        WhileRunning(dir, "magic on",
+            Sub(p)
                 Assert.True(WaitFor(Function() Viewable("now running in MASTER mode")))
                 Assert.Equal({"pinus", "zelkova"}, File.ReadAllLines(dir & "nofamily.txt"))
                 Assert.Equal("", File.ReadAllText(dir & "synonyms IN DB.txt"))
-            Finally
-                p.Kill()
-            End Try
-        End Using
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub TestStartNeedsNoData()
-        Dim dir = CopyProgram(False)
-        Using p = Start(dir, "test")
-            Try
+        WhileRunning(CopyProgram(False), "test",
+            Sub(p)
                 Assert.True(WaitFor(Function() Viewable("now running in TEST mode")))
                 Assert.False(p.HasExited)
-            Finally
-                p.Kill()
-            End Try
-        End Using
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub SecondStartShowsTheMessageInTheRunningCopy()
         Dim dir = CopyProgram(False)
-        Using first = Start(dir, "test")
-            Try
+        WhileRunning(dir, "test",
+            Sub(first)
                 Assert.True(WaitFor(Function() Viewable("now running in TEST mode")))
                 Assert.False(Viewable("""WindowsApplication1"""))
                 Using second = Start(dir, "test")
                     Assert.True(second.WaitForExit(30000))
                 End Using
                 Assert.True(WaitFor(Function() Viewable("""WindowsApplication1""")))
+            End Sub)
+    End Sub
+
+    Private Shared Sub WhileRunning(ByVal dir As String, ByVal args As String, ByVal check As Action(Of Process))
+        Using p = Start(dir, args)
+            Try
+                check(p)
             Finally
-                first.Kill()
+                p.Kill()
             End Try
         End Using
     End Sub
