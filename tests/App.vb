@@ -34,6 +34,15 @@ Public Module App
         GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
+    ''' <summary>Starts the main form and clicks a common name in its letter list.</summary>
+    Function ClickCommonName(ByVal name As String) As frmMain
+        Dim f = Load()
+        f.txtCNFL.Text = Left(name, 1)
+        f.lstCOM(iLC).SelectedItem = name
+        Raise(f.lstCOM(iLC), "OnClick", EventArgs.Empty)
+        Return f
+    End Function
+
     Sub PressEnter(ByVal box As TextBox)
         Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
     End Sub

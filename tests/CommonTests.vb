@@ -1,12 +1,4 @@
 Public Class CommonTests
-    Private Shared Function ClickCommonName(ByVal name As String) As frmMain
-        Dim f = App.Load()
-        f.txtCNFL.Text = Left(name, 1)
-        f.lstCOM(iLC).SelectedItem = name
-        App.Raise(f.lstCOM(iLC), "OnClick", EventArgs.Empty)
-        Return f
-    End Function
-
     <Fact>
     Public Sub TypedCommonNameIsSelectedInItsLetterList()
         Dim f = App.Load()
@@ -18,7 +10,7 @@ Public Class CommonTests
 
     <Fact>
     Public Sub ClickedCommonNameListsTheOtherNamesOfItsWoods()
-        Dim f = ClickCommonName("walnut")
+        Dim f = App.ClickCommonName("walnut")
         Assert.Equal({"black walnut (USA)", "Circassian walnut (Turkey)", "English walnut", "walnut", "walnut, black", "walnut, English"}, App.Items(f.lstOtherCOM))
         Assert.Equal("6", f.labNOtherComs.Text)
         Assert.True(f.imgShowBOT.Visible)
@@ -30,7 +22,7 @@ Public Class CommonTests
 
     <Fact>
     Public Sub PointerListsTheBotanicalNamesOfTheCommonName()
-        Dim f = ClickCommonName("walnut")
+        Dim f = App.ClickCommonName("walnut")
         App.Raise(f.imgShowBOT, "OnClick", EventArgs.Empty)
         Assert.True(f.lstBOTsome.Visible)
         Assert.Equal({"juglans nigra", "juglans regia"}, App.Items(f.lstBOTsome))
@@ -42,7 +34,7 @@ Public Class CommonTests
 
     <Fact>
     Public Sub ClickedOtherCommonNameBecomesTheCommonName()
-        Dim f = ClickCommonName("walnut")
+        Dim f = App.ClickCommonName("walnut")
         f.lstOtherCOM.SelectedItem = "English walnut"
         Assert.Equal("English walnut", f.txtCOM.Text)
         Assert.Equal("English walnut", f.lstCOM(4).SelectedItem)

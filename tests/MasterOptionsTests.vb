@@ -61,10 +61,7 @@ Public Class MasterOptionsTests
 
     <Fact>
     Public Sub CopyOtherCommonNamesOfTheMainWindow()
-        Dim f = App.Load()
-        f.txtCNFL.Text = "t"
-        f.lstCOM(iLC).SelectedItem = "teak"
-        App.Raise(f.lstCOM(iLC), "OnClick", EventArgs.Empty)
+        Dim f = App.ClickCommonName("teak")
         f.cmdMasterModeOptions.PerformClick()
         Dim m = App.Forms.frmMasterOptions
         Assert.Equal("teak", m.txtCOM.Text)
