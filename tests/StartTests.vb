@@ -54,6 +54,9 @@ Public Class StartTests
     End Sub
 
     Private Shared Sub WhileRunning(ByVal dir As String, ByVal args As String, ByVal check As Action(Of Process))
+        ' Opens this process's own X connection first: Xvfb resets when its last client leaves,
+        ' which could refuse the program's connection between two xwininfo calls.
+        Application.DoEvents()
         Using p = Start(dir, args)
             Try
                 check(p)
