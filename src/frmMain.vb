@@ -812,7 +812,7 @@ err_handler:
 
 		txtShowFamily.Text = tempstr
 
-		If InStr(txtBOT.Text, " ") Then 'at least one space has been entered
+		If InStr(lstBOTall.SelectedItem, " ") Then 'the picked name has at least one space
 			If handle_synonyms(lstBOTall.SelectedItem) Then
 				txtBOT.Focus() 'suck focus back to enter FULL worthless part of name
 			End If

@@ -2,7 +2,6 @@ Public Class BotanicalTests
     <Fact>
     Public Sub PickInTheFullListShowsFamilyAndSynonyms()
         Dim f = App.Load()
-        f.txtBOT.Text = "ulmus "
         f.lstBOTall.SelectedItem = "ulmus scabra"
         Assert.Equal("ULMACEAE", f.txtShowFamily.Text)
         Assert.Equal("ulmus scabra", f.txtBOT.Text)
