@@ -379,6 +379,7 @@ Module modPublic
             Err.Raise(999, , "impossible lack of common name in fill_otherCOM")
             done()
         ElseIf nOthercoms = 1 Then
+            frmMain.lstOtherCOM.Items.Clear()
             frmMain.lstOtherCOM.Items.Add(otherbots(0))
         Else
             err_string = "sort inside fill_otherCOM"

@@ -44,6 +44,16 @@ Public Class CommonTests
     End Sub
 
     <Fact>
+    Public Sub OnlyOtherCommonNameIsListedOnce()
+        Dim f = App.Load()
+        f.txtCOM.Text = "fir, silver"
+        App.Raise(f.lstCOM(iLC), "OnClick", EventArgs.Empty)
+        f.lstOtherCOM.SelectedItem = "fir, silver"
+        Assert.Equal({"fir, silver"}, App.Items(f.lstOtherCOM))
+        Assert.Equal("1", f.labNOtherComs.Text)
+    End Sub
+
+    <Fact>
     Public Sub FirstLetterBoxSwitchesTheLetterList()
         Dim f = App.Load()
         f.txtCNFL.Text = "e"
