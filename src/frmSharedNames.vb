@@ -26,9 +26,9 @@ Public Class frmSharedNames
 
         If (radCOM1.Checked) Then
             For a = 0 To iDA - 1
-                ' InStr gives the 1-based match position or 0, so any substring hit counts; only
-                ' the typed text is lowercased.
-                If (InStr(daBOTnocountry(a).c, name_ONE)) Then
+                ' InStr gives the 1-based match position or 0, so any substring hit counts; the
+                ' typed text and the common name are both lowercased.
+                If (InStr(LCase(daBOTnocountry(a).c), name_ONE)) Then
                     name1(i1) = daBOTnocountry(a).b & " = " & daBOTnocountry(a).c
                     i1 = i1 + 1
                 End If
@@ -61,7 +61,7 @@ Public Class frmSharedNames
         ' With neither button checked, no message is shown and list two reports none found.
         If (radCOM2.Checked) Then
             For a = 0 To iDA - 1
-                If (InStr(daBOTnocountry(a).c, name_TWO)) Then
+                If (InStr(LCase(daBOTnocountry(a).c), name_TWO)) Then
                     name2(i2) = daBOTnocountry(a).b & " = " & daBOTnocountry(a).c
 
                     ' The same shared entry can be added more than once; remove_dupes below

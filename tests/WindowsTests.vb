@@ -42,6 +42,20 @@ Public Class WindowsTests
     End Sub
 
     <Fact>
+    Public Sub SharedNamesFindCommonNamesWithCapitals()
+        Dim f = App.Load()
+        f.cmdBot4TwoCom.PerformClick()
+        Dim s = App.Forms.frmSharedNames
+        s.radCOM1.Checked = True
+        s.txtONE.Text = "English"
+        s.radCOM2.Checked = True
+        s.txtTWO.Text = "walnut"
+        s.cmdDOIT.PerformClick()
+        Assert.Equal("4 names found", s.labONE.Text)
+        Assert.Equal({"juglans regia = walnut, English", "juglans regia = English walnut"}, App.Items(s.lstShared))
+    End Sub
+
+    <Fact>
     Public Sub OtherFeaturesFindAndSortNamesWithTwoWords()
         Dim f = App.Load()
         f.cmdOtherFeatures.PerformClick()
