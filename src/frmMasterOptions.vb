@@ -218,15 +218,15 @@ Public Class frmMasterOptions
     Private Sub cmdCopyOtherCOM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyOtherCOM.Click
         Dim i As Integer
         ts = ""
-        ' The count comes from nOthercoms, not from the list's own item count, so the two have to
-        ' agree.
-        For i = 0 To nOthercoms - 1
+        ' The count comes from the list's own item count, as frmMain empties the list without
+        ' resetting nOthercoms.
+        For i = 0 To frmMain.lstOtherCOM.Items.Count - 1
             ts = ts & frmMain.lstOtherCOM.Items(i) & vbCrLf
         Next i
         Me.txtList.Text = ts
-        Me.labNnames.Text = nOthercoms & " otherCOMs found"
+        Me.labNnames.Text = frmMain.lstOtherCOM.Items.Count & " otherCOMs found"
         If Me.radOutToNotesfile.Checked Then
-            ts = vbCrLf & vbCrLf & nOthercoms & " COM names" & vbCrLf & ts & vbCrLf
+            ts = vbCrLf & vbCrLf & frmMain.lstOtherCOM.Items.Count & " COM names" & vbCrLf & ts & vbCrLf
             outfilenum = FreeFile()
             FileOpen(outfilenum, notesfilefullpath, OpenMode.Append)
             PrintLine(outfilenum, ts)

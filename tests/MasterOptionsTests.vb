@@ -71,6 +71,16 @@ Public Class MasterOptionsTests
     End Sub
 
     <Fact>
+    Public Sub CopyOtherCommonNamesAfterTheListWasEmptied()
+        Dim f = App.ClickCommonName("walnut")
+        f.txtCOM.Text = "oak"
+        f.cmdMasterModeOptions.PerformClick()
+        App.Forms.frmMasterOptions.cmdCopyOtherCOM.PerformClick()
+        Assert.Equal("", App.Forms.frmMasterOptions.txtList.Text)
+        Assert.Equal("0 otherCOMs found", App.Forms.frmMasterOptions.labNnames.Text)
+    End Sub
+
+    <Fact>
     Public Sub ReportDupesFindsTheFirstPair()
         App.Load()
         daBOT(1) = daBOT(0)
