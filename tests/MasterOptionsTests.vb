@@ -68,16 +68,11 @@ Public Class MasterOptionsTests
         m.cmdCopyOtherCOM.PerformClick()
         Assert.Equal("Burmese teak (Myanmar)" & vbCrLf & "teak" & vbCrLf, m.txtList.Text)
         Assert.Equal("2 otherCOMs found", m.labNnames.Text)
-    End Sub
-
-    <Fact>
-    Public Sub CopyOtherCommonNamesAfterTheListWasEmptied()
-        Dim f = App.ClickCommonName("walnut")
+        ' typing a common name empties the main window's list
         f.txtCOM.Text = "oak"
-        f.cmdMasterModeOptions.PerformClick()
-        App.Forms.frmMasterOptions.cmdCopyOtherCOM.PerformClick()
-        Assert.Equal("", App.Forms.frmMasterOptions.txtList.Text)
-        Assert.Equal("0 otherCOMs found", App.Forms.frmMasterOptions.labNnames.Text)
+        m.cmdCopyOtherCOM.PerformClick()
+        Assert.Equal("", m.txtList.Text)
+        Assert.Equal("0 otherCOMs found", m.labNnames.Text)
     End Sub
 
     <Fact>

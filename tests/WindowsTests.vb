@@ -39,13 +39,7 @@ Public Class WindowsTests
         Assert.Equal({"NONE FOUND"}, App.Items(s.lstTWO))
         Assert.Equal({"NO SHARED NAMES"}, App.Items(s.lstShared))
         Assert.Equal("# of shared names = 0", s.labShared.Text)
-    End Sub
-
-    <Fact>
-    Public Sub SharedNamesFindCommonNamesWithCapitals()
-        Dim f = App.Load()
-        f.cmdBot4TwoCom.PerformClick()
-        Dim s = App.Forms.frmSharedNames
+        ' a typed word finds common names whatever their capitals
         s.radCOM1.Checked = True
         s.txtONE.Text = "English"
         s.radCOM2.Checked = True
