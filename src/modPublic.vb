@@ -402,7 +402,7 @@ errhand:
 
     End Sub
 
-    ' insert_family assigns a genera to the entries in daCOM whose genera is known
+    ' insert_family assigns a family to the entries in daCOM whose genera is known
     ' and writes the unknown genera to the output file nofamily.txt
     Public Sub insert_family()
         ' ita holds at most 1001 entries. Unknown genera are stored with repeats and only
@@ -432,7 +432,7 @@ errhand:
             ' search the array of known genera and wriite the array if its a match
             For j = 0 To nfg_pair - 1
                 If fg_pair(j).genera = lcgenera Then
-                    daCOM(i).f = fg_pair(j).genera
+                    daCOM(i).f = fg_pair(j).family
                     b_dupe = True
                     Exit For
                 End If

@@ -8,6 +8,7 @@ Public Class StartTests
         Assert.Contains("quercus robur", App.Items(f.lstBOTall))
         f.lstBOTall.SelectedItem = "quercus robur"
         Assert.Equal("FAGACEAE", f.txtShowFamily.Text)
+        Assert.Equal("fagaceae", daCOM.First(Function(r) r.b = "quercus robur").f)
         Assert.Contains("SYNONYM FOR quercus robur", App.Items(f.lstCOM(Asc("S") - Asc("A"))))
     End Sub
 
