@@ -405,10 +405,10 @@ errhand:
     ' insert_family assigns a family to the entries in daCOM whose genera is known
     ' and writes the unknown genera to the output file nofamily.txt
     Public Sub insert_family()
-        ' ita holds at most 1001 entries. Unknown genera are stored with repeats and only
+        ' ita has a slot for every daCOM entry. Unknown genera are stored with repeats and only
         ' deduplicated after the loop, so each unmatched daCOM entry takes a slot.
         Dim i As Integer, j As Integer
-        Dim ita(1000) As String			' array of unknown genera
+        Dim ita(iDA) As String			' array of unknown genera
         Dim b_dupe As Boolean
         Dim ii As Integer		' index of space between words in bot name
         Dim lcgenera As String

@@ -82,12 +82,20 @@ Public Class RulesTests
     End Sub
 
     <Fact>
-    Public Sub InsertFamilyWritesNoFileForANormalUser()
+    Public Sub InsertFamilyListsTheUnknownGeneraForTheMasterOnly()
         App.Load()
         Dim dir = TempFolder()
         dataPath = dir
         insert_family()
         Assert.False(File.Exists(dir & "nofamily.txt"))
+        ' each unknown genus takes a slot before the repeats are removed
+        kUserType = usertype.MASTER
+        For i = 0 To 1199
+            daCOM(i).b = "genus" & (i Mod 2) & " species"
+        Next
+        iDA = 1200
+        insert_family()
+        Assert.Equal({"genus0", "genus1"}, File.ReadAllLines(dir & "nofamily.txt"))
     End Sub
 
     <Fact>
