@@ -530,9 +530,9 @@ errwritelines:
         Dim fernut As String
         Dim ferb As Boolean
         ii = InStr(species, " ")
-        ' The genus is everything before the first space. It is compared without case folding,
-        ' unlike insert_family, which lower-cases it first.
-        fernut = Left(species, ii - 1)
+        ' The genus is everything before the first space. It is lower-cased first, as in
+        ' insert_family, since fg_pair genera are lower case.
+        fernut = LCase(Left(species, ii - 1))
         ferb = False
         For i = 0 To nfg_pair - 1
             If fg_pair(i).genera = fernut Then

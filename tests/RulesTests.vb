@@ -50,11 +50,11 @@ Public Class RulesTests
     End Sub
 
     <Fact>
-    Public Sub GetFamilyFindsTheGenusAsWritten()
+    Public Sub GetFamilyFindsTheGenusInAnyCase()
         App.Load()
         Assert.Equal("fagaceae", getFamily("quercus robur"))
         Assert.Equal("NOT YET IN DATABASE", getFamily("pinus picea"))
-        Assert.Equal("NOT YET IN DATABASE", getFamily("Quercus robur"))
+        Assert.Equal("fagaceae", getFamily("Quercus robur"))
         Assert.Equal("", getFamily(""))
     End Sub
 
