@@ -83,10 +83,10 @@ Public Class frmOutput
                         PrintLine(outfilenum, daBOT(i).b + "," + Chr(34) + daBOT(i).c + Chr(34) + ", " + getFamily(daBOT(i).b))
 
                     Case 5 ' type 5   species, common, fam, genus, spec epithet
-                        ' The species must contain a space. For "Quercus alba" the space is at 8,
-                        ' so Left 7 gives the genus "Quercus" and Mid from 9 gives the epithet
-                        ' "alba". With no space InStr returns 0 and Left gets -1, which throws.
-                        lastComma = InStr(daBOT(i).b, " ")
+                        ' For "Quercus alba" the space is at 8, so Left 7 gives the genus "Quercus"
+                        ' and Mid from 9 gives the epithet "alba". A name with no space is all
+                        ' genus, with an empty epithet.
+                        lastComma = InStr(daBOT(i).b & " ", " ")
                         moreInfo = "," + Microsoft.VisualBasic.Left(daBOT(i).b, lastComma - 1) + "," + Mid(daBOT(i).b, lastComma + 1)
                         PrintLine(outfilenum, daBOT(i).b + "," + Chr(34) + daBOT(i).c + Chr(34) + "," + getFamily(daBOT(i).b) + moreInfo)
 

@@ -529,9 +529,9 @@ errwritelines:
         Dim jj As String = ""
         Dim fernut As String
         Dim ferb As Boolean
-        ii = InStr(species, " ")
-        ' The genus is everything before the first space. It is lower-cased first, as in
-        ' insert_family, since fg_pair genera are lower case.
+        ii = InStr(species & " ", " ")
+        ' The genus is everything before the first space, or the whole name when it has none. It
+        ' is lower-cased first, as in insert_family, since fg_pair genera are lower case.
         fernut = LCase(Left(species, ii - 1))
         ferb = False
         For i = 0 To nfg_pair - 1

@@ -28,6 +28,11 @@ Public Class OutputTests
             Assert.Equal(t.Item3, lines(0))
             Assert.Equal(t.Item4, lines.Length)
         Next
+        ' a botanical name without a space is all genus
+        daBOT(0).b = "abies"
+        o.optType5.Checked = True
+        Assert.Equal({"done printing " & dataPath & "woodnamedata1.csv"}, App.Boxes(Sub() o.cmdCreate.PerformClick()))
+        Assert.Equal("abies,""fir, silver"",pinaceae,abies,", File.ReadAllLines(dataPath & "woodnamedata1.csv")(0))
     End Sub
 
     <Fact>
