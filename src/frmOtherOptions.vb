@@ -10,6 +10,9 @@ Public Class frmOtherOptions
         Dim icount As Integer
         Dim bfound As Boolean
         Dim sSearchWord1 As String, sSearchWord2 As String
+        ' The button stays off while the loop yields to DoEvents, so a second click cannot
+        ' start a search inside this one.
+        cmdFindShared.Enabled = False
         lstDisplay.Items.Clear()
         sSearchWord1 = txtWord1.Text
         sSearchWord2 = txtWord2.Text
@@ -44,6 +47,7 @@ Public Class frmOtherOptions
         Next icount
 
         lstDisplay.Items.Add(nfound & " matches found")
+        cmdFindShared.Enabled = True
     End Sub
 
     Private Sub cmdSortByBOT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSortByBOT.Click

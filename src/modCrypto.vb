@@ -32,6 +32,7 @@ Module modCrypto
 
         Exit Sub
 err0:
+        iDA = iFill
         err_msg("getwoodnames from encrypted", err_string)
     End Sub
     Public Sub getfamilynames(ByVal inpfilename As String)

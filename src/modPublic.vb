@@ -583,8 +583,8 @@ errwritelines:
 
 
     ''' <summary>
-    ''' Each line must read "synonym = accepted". A line without "=" has no parsedtext(1) and raises
-    ''' an error. Both sides are trimmed and lower-cased, and daSYN holds at most 3001 pairs.
+    ''' Each line must read "synonym = accepted". A line without "=", such as a blank line, is
+    ''' skipped. Both sides are trimmed and lower-cased, and daSYN holds at most 3001 pairs.
     ''' </summary>
     Public Sub get_synonyms()
         Dim parsedtext() As String
@@ -597,6 +597,7 @@ errwritelines:
         ndaSYN = 0
         Do While Not EOF(Syn_num)
             each_data = LineInput(Syn_num)
+            If InStr(each_data, "=") = 0 Then Continue Do
             parsedtext = Split(each_data, "=")
             daSYN(ndaSYN).synonym = LCase(Trim(parsedtext(0)))
             daSYN(ndaSYN).accepted = LCase(Trim(parsedtext(1)))
@@ -724,6 +725,7 @@ errwritelines:
         Exit Function
 errreadlines:
         err_msg("read_lines", err_string)
+        FileClose(nfile)
 
     End Function
 
