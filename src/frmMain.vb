@@ -371,7 +371,7 @@ err_handler:
 		Dim family_genera_pair_all_list_reduced(300) As family_genera_pair
 		Dim temp() As String
 
-		Dim genera_not_needed(4000) As Integer
+		Dim needed_pair_index(4000) As Integer
 
 		Dim filename As String
 		Dim tempfilename As Integer
@@ -388,7 +388,7 @@ err_handler:
 
 		Dim icount As Integer
 
-		Dim fined() As String
+		Dim species_genera() As String
 		Dim no_family(1000) As String
 
 		Dim tbit As String
@@ -433,7 +433,7 @@ err_handler:
 			err_string = "calling input decryption on species file"
 			getwoodnames_from_encrypted(dataPath & "woodMASTERdata.plh")
 
-			ReDim fined(iDA)
+			ReDim species_genera(iDA)
 
 			'get only the genus to avoid duplicates --- this is an ALPHA sort, mind you
 			For irecs = 0 To iDA - 1
@@ -449,16 +449,16 @@ err_handler:
 					' The genus is the text before the first space, lowercased: "Quercus alba"
 					' gives "quercus".
 					tbit = LCase(Microsoft.VisualBasic.Left(tbit, itemp - 1))
-					fined(irecs) = tbit
+					species_genera(irecs) = tbit
 				End If
 			Next
 
-			QuickSortString(fined, 0, iDA - 1)
+			QuickSortString(species_genera, 0, iDA - 1)
 
 			' After sorting, duplicates are blanked so only the last entry of each run survives.
 			' For example, quercus, quercus, ulmus becomes "", quercus, ulmus.
 			For irecs = 1 To iDA - 1
-				If fined(irecs) = fined(irecs - 1) Then fined(irecs - 1) = "" 'erase them
+				If species_genera(irecs) = species_genera(irecs - 1) Then species_genera(irecs - 1) = "" 'erase them
 			Next
 
 			'squish them down
@@ -466,8 +466,8 @@ err_handler:
 			' This compacts the non-blank genera to the front. ngenera is then the unique count,
 			' and entries above it are leftovers.
 			For irecs = 0 To iDA - 1
-				If fined(irecs) <> "" Then
-					fined(ifamily) = fined(irecs)
+				If species_genera(irecs) <> "" Then
+					species_genera(ifamily) = species_genera(irecs)
 					ifamily = ifamily + 1
 				End If
 			Next
@@ -606,19 +606,19 @@ err_handler:
 			family_genera_index = 0 'the TOTAL list of all genera WITH assigned families
 			ifamily = 0 'the REDUCED list
 
-			' This is a merge walk over two sorted lists: fined (the unique species genera) and
-			' the pairs sorted by genus. Both lists must use the same ordering, or the < and >
+			' This is a merge walk over two sorted lists: species_genera (the unique genera) and the
+			' pairs sorted by genus. Both lists must use the same ordering, or the < and >
 			' branches step past real matches. The species genera were lowercased, so a pair
 			' matches only when its genus text compares equal to the lowercase form.
 			Do
-				tbit = fined(genera_index)
+				tbit = species_genera(genera_index)
 
 				If family_genera_pair_all(family_genera_index).genera = tbit Then 'they match ... so record and move on
 
 					' This records the index of each matched pair. Both indexes advance on a
 					' match, so when the pair file lists a genus twice, only its first pair is
 					' kept. The second pair then compares less than the next genus and is skipped.
-					genera_not_needed(ifamily) = family_genera_index
+					needed_pair_index(ifamily) = family_genera_index
 					ifamily = ifamily + 1 'we need this one
 					genera_index = genera_index + 1
 					family_genera_index = family_genera_index + 1
@@ -640,7 +640,7 @@ err_handler:
 			nreduced = ifamily
 
 			For irecs = 0 To nreduced - 1 'load REDUCED (and SORTED) array for subsequent sorting
-				family_genera_pair_all_reduced(irecs) = family_genera_pair_all(genera_not_needed(irecs))
+				family_genera_pair_all_reduced(irecs) = family_genera_pair_all(needed_pair_index(irecs))
 			Next
 
 			filename = dataPath & "_family_genera_reduced_by_genera (" & CStr(nreduced) & ").txt"
@@ -658,7 +658,7 @@ err_handler:
 						' This is a linear search: a raw line is kept only when its genus occurs
 						' among the species genera.
 						For ib = 0 To ngenera 'where ngenera is the number of unique genus names in species
-							If temp(0) = fined(ib) Then
+							If temp(0) = species_genera(ib) Then
 								satemp(ifamily) = lines(irecs)
 								ifamily = ifamily + 1
 								Exit For
@@ -683,10 +683,10 @@ err_handler:
 			family_genera_index = 0
 			icount = 0
 
-			' The reduced pairs were taken from matches with fined. So this walk can only turn up
-			' species genera that have no pair.
+			' The reduced pairs were taken from matches with species_genera. So this walk can only
+			' turn up species genera that have no pair.
 			Do
-				tbit = fined(genera_index)
+				tbit = species_genera(genera_index)
 
 				If family_genera_pair_all_reduced(family_genera_index).genera = tbit Then
 					'they match, so move on
@@ -712,7 +712,7 @@ err_handler:
 				' listed as having no family.
 				If family_genera_index >= nreduced Then
 					For irecs = genera_index To ngenera - 1
-						no_family(icount) = fined(irecs)
+						no_family(icount) = species_genera(irecs)
 						icount = icount + 1
 					Next
 					Exit Do

@@ -256,19 +256,19 @@ Public Class frmMasterOptions
 
     Private Sub cmdEncryptNames_Click(sender As Object, e As EventArgs) Handles cmdEncryptNames.Click
         Dim rawdata(0) As Byte
-        Dim filelen, data_start, data_len As Integer
-        getrawbytes(rawdata, filelen, data_len, data_start, dataPath & "woodMASTERdata.txt")
-        encrypt_to_outputfile(rawdata, data_len, data_start, "VelmeVan encrypted wood name data, MASTER data set, version 1.0.2", dataPath & "woodMASTERdata.plh")
+        Dim filelen, kExtra, ngroups As Integer
+        getrawbytes(rawdata, filelen, ngroups, kExtra, dataPath & "woodMASTERdata.txt")
+        encrypt_to_outputfile(rawdata, ngroups, kExtra, "VelmeVan encrypted wood name data, MASTER data set, version 1.0.2", dataPath & "woodMASTERdata.plh")
         frmMain.frmMain_Load(sender, e)
         MsgBox("done encrypting the MASTER wood name data")
     End Sub
 
     Private Sub cmdEncryptFamily_Click(sender As Object, e As EventArgs) Handles cmdEncryptFamily.Click
         Dim rawdata(0) As Byte
-        Dim filelen, data_start, data_len As Integer
+        Dim filelen, kExtra, ngroups As Integer
         frmMain.fix_family_pair_files()
-        getrawbytes(rawdata, filelen, data_len, data_start, reduced_family_list_filename)
-        encrypt_to_outputfile(rawdata, data_len, data_start, "VelmeVan encrypted wood name, family botanical data, version 1.0.1", dataPath & "woodMASTERfamilygenera.plh")
+        getrawbytes(rawdata, filelen, ngroups, kExtra, reduced_family_list_filename)
+        encrypt_to_outputfile(rawdata, ngroups, kExtra, "VelmeVan encrypted wood name, family botanical data, version 1.0.1", dataPath & "woodMASTERfamilygenera.plh")
         frmMain.frmMain_Load(sender, e)
         MsgBox("done encrypting the family name data")
     End Sub

@@ -14,7 +14,7 @@ Public Class frmOutput
     ' this is fired when the user presses the cmdCreate button to create the output file
     Private Sub cmdCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCreate.Click
         Dim i As Integer
-        Dim lastComma As Integer
+        Dim firstSpace As Integer
         Dim outfname As String ' the name of the output data file
         Dim boolCommon As Boolean ' flag denoting whether we are outputing just common names
         Dim moreInfo As String
@@ -86,8 +86,8 @@ Public Class frmOutput
                         ' For "Quercus alba" the space is at 8, so Left 7 gives the genus "Quercus"
                         ' and Mid from 9 gives the epithet "alba". A name with no space is all
                         ' genus, with an empty epithet.
-                        lastComma = InStr(daBOT(i).b & " ", " ")
-                        moreInfo = "," + Microsoft.VisualBasic.Left(daBOT(i).b, lastComma - 1) + "," + Mid(daBOT(i).b, lastComma + 1)
+                        firstSpace = InStr(daBOT(i).b & " ", " ")
+                        moreInfo = "," + Microsoft.VisualBasic.Left(daBOT(i).b, firstSpace - 1) + "," + Mid(daBOT(i).b, firstSpace + 1)
                         PrintLine(outfilenum, daBOT(i).b + "," + Chr(34) + daBOT(i).c + Chr(34) + "," + getFamily(daBOT(i).b) + moreInfo)
 
                 End Select

@@ -526,26 +526,26 @@ errwritelines:
         End If
         Dim i As Long
         Dim ii As Integer
-        Dim jj As String = ""
-        Dim fernut As String
-        Dim ferb As Boolean
+        Dim family As String = ""
+        Dim lcgenera As String
+        Dim bfound As Boolean
         ii = InStr(species & " ", " ")
         ' The genus is everything before the first space, or the whole name when it has none. It
         ' is lower-cased first, as in insert_family, since fg_pair genera are lower case.
-        fernut = LCase(Left(species, ii - 1))
-        ferb = False
+        lcgenera = LCase(Left(species, ii - 1))
+        bfound = False
         For i = 0 To nfg_pair - 1
-            If fg_pair(i).genera = fernut Then
-                jj = fg_pair(i).family
-                ferb = True
+            If fg_pair(i).genera = lcgenera Then
+                family = fg_pair(i).family
+                bfound = True
                 Exit For
             End If
         Next
         ' A genus missing from fg_pair gives the text "NOT YET IN DATABASE", not an empty string.
-        If Not ferb Then
-            jj = "NOT YET IN DATABASE"
+        If Not bfound Then
+            family = "NOT YET IN DATABASE"
         End If
-        getFamily = jj
+        getFamily = family
     End Function
 
     Function check_needed_access() As Boolean

@@ -11,9 +11,9 @@ Public Class RulesTests
     Private Shared Sub Encrypt(ByVal text As String, ByVal plh As String)
         File.WriteAllText(plh & ".txt", text)
         Dim rawdata(0) As Byte
-        Dim filelen, data_start, data_len As Integer
-        getrawbytes(rawdata, filelen, data_len, data_start, plh & ".txt")
-        encrypt_to_outputfile(rawdata, data_len, data_start, "test data", plh)
+        Dim filelen, kExtra, ngroups As Integer
+        getrawbytes(rawdata, filelen, ngroups, kExtra, plh & ".txt")
+        encrypt_to_outputfile(rawdata, ngroups, kExtra, "test data", plh)
     End Sub
 
     <Fact>
