@@ -188,25 +188,25 @@ Public Class frmMain
 
 				Dim irecsBOT As Integer
 				Dim isyn As Integer
-				Dim temp2 As String
+				Dim synfilenum As Integer
 
 				irecsBOT = 0 'init
 
 				'create a file containing anomalous synonym data ... to be used later
-				temp2 = FreeFile()
-				FileOpen(CInt(temp2), dataPath & "synonyms IN DB.txt", OpenMode.Output, OpenAccess.Write,,
+				synfilenum = FreeFile()
+				FileOpen(synfilenum, dataPath & "synonyms IN DB.txt", OpenMode.Output, OpenAccess.Write,,
 						 -1)
 				For irecs = 0 To iDA - 1
 					For isyn = 0 To ndaSYN - 1
 						' This lists synonyms that also appear as the botanical name of a regular,
 						' non-SYNONYM row. The nested scan costs iDA times ndaSYN comparisons.
 						If daSYN(isyn).synonym = daBOT(irecs).b AndAlso Microsoft.VisualBasic.Left(daBOT(irecs).c, 7) <> "SYNONYM" Then
-							PrintLine(CInt(temp2), daSYN(isyn).synonym & " = " & daSYN(isyn).accepted)
+							PrintLine(synfilenum, daSYN(isyn).synonym & " = " & daSYN(isyn).accepted)
 							irecsBOT = irecsBOT + 1
 						End If
 					Next
 				Next
-				FileClose(CInt(temp2))
+				FileClose(synfilenum)
 
 				If irecsBOT = 0 Then 'nothing bad was found
 					'nothing to see here, move along ...
@@ -278,7 +278,6 @@ err_handler:
 		FileOpen(FileNumber, notesfilefullpath, OpenMode.Input,,,)
 
 		Dim Temp As String
-		Dim jkh As Integer
 
 		Temp = ""
 		nLines = 0
@@ -318,8 +317,7 @@ err_handler:
 
 			frmNOTES.labNLines.Text = "this file, as read from the hard drive, contains " & CStr(nLines + 1) & " lines"
 
-			jkh = FileNumber
-			FileClose(jkh)
+			FileClose(FileNumber)
 
 		ElseIf Err.Number = 53 Then
 
@@ -331,8 +329,7 @@ err_handler:
 			frmNOTES.txtUser.Text = ""
 			frmNOTES.labNLines.Text = "this file, as read from the hard drive, contains " & CStr(0) & " lines"
 
-			jkh = FileNumber
-			FileClose(jkh)
+			FileClose(FileNumber)
 
 		Else
 
@@ -340,8 +337,7 @@ err_handler:
 				   & vbCrLf & "the file being attempted is:" _
 				   & vbCrLf & notesfilefullpath)
 
-			jkh = FileNumber
-			FileClose(jkh)
+			FileClose(FileNumber)
 
 		End If
 
@@ -368,16 +364,13 @@ err_handler:
 		' The capacities are fixed: 30001 raw pairs, 4001 reduced pairs and 40001 lines. Larger
 		' inputs raise an index error, which goes to err_handler.
 		Dim family_genera_pair_all_reduced(4000) As family_genera_pair
-		Dim family_genera_pair_all_list_reduced(300) As family_genera_pair
 		Dim temp() As String
 
 		Dim needed_pair_index(4000) As Integer
 
 		Dim filename As String
-		Dim tempfilename As Integer
 		Dim lines(40000) As String
-		Dim ntempfilelines As Integer
-		Dim ifamily_genera_raw_list As Integer, ifamily_genera_raw_list_all As Integer, ifamily_genera_raw_list_all_reduced As Integer
+		Dim ifamily_genera_raw_list As Integer, ifamily_genera_raw_list_all As Integer
 		Dim genera_index As Integer
 		Dim ngenera As Integer
 
@@ -393,10 +386,7 @@ err_handler:
 
 		Dim tbit As String
 		Dim ifamily As Integer
-		Dim ifamilystring As String
 		Dim satemp() As String
-		Dim save_index As Integer
-		Dim index As Integer
 
 		On Error GoTo err_handler
 
@@ -508,7 +498,6 @@ err_handler:
 
 			err_string = "catch family dupes 1"
 			ifamily_genera_raw_list = 0
-			tempfilename = FreeFile()
 			For irecs = 1 To ifamily_genera_raw_list_all - 1
 				If family_genera_pair_all(irecs).genera = family_genera_pair_all(irecs - 1).genera Then
 					' lines() is reused as output from index 0. Its file content was already
@@ -521,7 +510,6 @@ err_handler:
 
 			Dim ib As Integer
 			Dim ja As Integer
-			Dim isecondpart As Integer
 			Dim isecondpart_list() As String
 			Dim nsecondpart As Integer
 
@@ -877,7 +865,6 @@ err_handler:
 		Dim i As Integer
 		Dim itemp As Integer
 		Dim nudge As Integer
-		Dim key As String
 		Dim word As String
 		Dim bit1 As String
 
@@ -947,7 +934,7 @@ err_handler:
 		lstBotChange = False
 		' lstBotChange was cleared first, so this direct call is not swallowed by the early exit
 		' in txtBOT_TextChanged.
-		txtBOT_TextChanged(CType(Me, Object), CType(AcceptButton, EventArgs))
+		txtBOT_TextChanged(Me, Nothing)
 
 	End Sub
 
@@ -956,7 +943,6 @@ err_handler:
 		'WORKS solely off of the ALL list
 
 		Dim i As Integer
-		Dim j As Integer
 
 		' imgShowBOT and cmdSearchBOT set this flag before clearing txtBOT. That way the clearing
 		' does not hide lstBOTsome and put the full list back.
@@ -1100,11 +1086,8 @@ err_handler:
 		'remember!! ... we CLEARED ALL COMMON name boxes before filling in the SELECTEDONE so an input = 26!
 
 		Dim iCOM As Integer
-		Dim i As Integer
-		Dim icount As String
 		Dim tempBOT As String
 		Dim LCcount As Integer
-		Dim message As String
 
 		On Error GoTo err_handler
 
@@ -1324,11 +1307,8 @@ err_handler:
 		'remember!! ... we cleared all COMmon name boxes before filling in the SELECTEDONE so an input = 26!
 
 		Dim iCOM As Integer
-		Dim i As Integer
-		Dim icount As String
 		Dim tempBOT As String
 		Dim LCcount As Integer
-		Dim message As String
 
 		On Error GoTo err_handler
 
@@ -1395,7 +1375,7 @@ err_handler:
 	Private Sub txtSearchBOT_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearchBOT.KeyPress
 		'If the user pressed the Enter key.
 		If e.KeyChar = ChrW(Keys.Enter) Then
-			cmdSearchBOT_Click(CType(Me, Object), CType(AcceptButton, EventArgs))
+			cmdSearchBOT_Click(Me, Nothing)
 		End If
 	End Sub
 
@@ -1453,7 +1433,7 @@ err_handler:
 	Private Sub txtSearchCOM_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearchCOM.KeyPress
 		'If the user pressed the Enter key.
 		If e.KeyChar = ChrW(Keys.Enter) Then
-			cmdSearchCOM_Click(CType(Me, Object), CType(AcceptButton, EventArgs))
+			cmdSearchCOM_Click(Me, Nothing)
 		End If
 	End Sub
 
@@ -1462,7 +1442,6 @@ err_handler:
 		Dim i As Integer
 		Dim tempCOM As String
 		Dim array_index As Integer
-		Dim ib As Integer
 		Dim OK As Boolean
 		Dim unitest As String
 		Dim iparenthesis As Integer
@@ -1540,8 +1519,6 @@ err_handler:
 
 		fnum = FreeFile()
 		err_string = "cannot open file: " & notesfilefullpath
-
-		Dim irecs As Integer, j As Integer
 
 		If lstBOTall.Visible Then
 			iwhich = 1

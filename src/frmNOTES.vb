@@ -8,7 +8,7 @@ Public Class frmNOTES
         kSave = True
         ' The handler saves and clears kSave, so the FormClosing event raised by Close() does not
         ' write the file a second time.
-        frmNOTES_FormClosing(Me, AcceptButton)
+        frmNOTES_FormClosing(Me, Nothing)
         Close()
     End Sub
 

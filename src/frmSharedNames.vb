@@ -3,7 +3,7 @@ Public Class frmSharedNames
     Private Sub DOIT(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDOIT.Click
         Dim a, b As Long
         ' Each array holds indexes 0 to 2500.
-        Dim name1(2500), name2(2500), [shared](2500), specific1(2500), specific2(2500) As String
+        Dim name1(2500), name2(2500), specific1(2500) As String
 
         lstONE.Items.Clear()
         lstTWO.Items.Clear()

@@ -6,7 +6,6 @@ Module modCrypto
         Dim i As Integer, iFill As Integer
         Dim arr2(200000) As String
         Dim words() As String
-        Dim temp0 As String
 
         On Error GoTo err0
         err_string = "read encrypted file"
@@ -22,8 +21,7 @@ Module modCrypto
         err_string = "convert string array to structured array"
         iFill = 0
         For i = 0 To iDA - 1
-            temp0 = arr2(i)
-            words = Split(temp0, "=")
+            words = Split(arr2(i), "=")
             daCOM(iFill).c = Trim$(words(1))
             daCOM(iFill).b = Trim$(words(0))
             iFill = iFill + 1
@@ -43,7 +41,6 @@ err0:
         Dim arr2(30000) As String
         Dim arr3(30000) As String
         Dim words() As String
-        Dim temp0 As String
         Dim nchar As Integer, ngroups As Integer
         reread = My.Computer.FileSystem.ReadAllBytes(inpfilename)
         nchar = UBound(reread) + 1
@@ -52,8 +49,7 @@ err0:
         nfg_pair = convert_to_string(a, ngroups, arr2)
 
         For i = 0 To nfg_pair - 1
-            temp0 = arr2(i)
-            words = Split(temp0, ",")
+            words = Split(arr2(i), ",")
             fg_pair(i).family = words(0)
             fg_pair(i).genera = words(1)
         Next
@@ -103,16 +99,14 @@ err0:
 
         ReDim bytestring(nGroups * 127 - 1)
         Dim i As Integer, j As Integer
-        Dim n As Integer, k As Integer, k2 As Integer
+        Dim n As Integer, k As Integer
         Dim c As Integer
-        k = 0
         For i = 1 To nGroups
             j = (i - 1) * 127
             c = i * 128
-            k2 = reread(c)
+            k = reread(c)
             For n = 0 To 126
-                bytestring(n + j) = keystring((n + k2) Mod 128) Xor reread(n + 1 + c)
-                k = k + 1
+                bytestring(n + j) = keystring((n + k) Mod 128) Xor reread(n + 1 + c)
             Next
         Next
 

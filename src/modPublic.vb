@@ -16,7 +16,7 @@ Module modPublic
         Public accepted As String
 
     End Structure
-    Public nwoodArray As String
+    Public nwoodArray As Integer
     Public ndaSYN As Integer
     Public kModeString As String
     ' ****************************************************************************************************************
@@ -162,7 +162,7 @@ Module modPublic
         Dim Low As Int32
         Dim High As Int32
         Dim Before As wooddatatype
-        Dim Middle As Object
+        Dim Middle As String
 
         Low = First
         High = Last
@@ -199,7 +199,7 @@ Module modPublic
         Dim Low As Int32
         Dim High As Int32
         Dim Before As wooddatatype
-        Dim Middle As Object
+        Dim Middle As String
 
         Low = First
         High = Last
@@ -420,8 +420,7 @@ errhand:
             ' data integrity check -- find position of first space ii and extract genera
             ii = InStr(daCOM(i).b, " ")
             If ii = 0 Then
-                Dim xx = "WTF ??? --- impossible family name"
-                MsgBox(xx)
+                MsgBox("WTF ??? --- impossible family name")
                 Exit Sub
             End If
 
@@ -556,8 +555,6 @@ errwritelines:
         ' below detects it.
         On Error Resume Next
 
-        Dim fso As Object
-        fso = CreateObject("Scripting.FileSystemObject")
         Err.Clear()
         filenum = FreeFile()
         FileOpen(filenum, fullnotesfile, OpenMode.Output)
@@ -568,7 +565,6 @@ errwritelines:
             ' The test file exists only to prove write access and is removed once it opens.
             System.IO.File.Delete(fullnotesfile)
         End If
-        fso = Nothing
     End Function
     ' part of the 'help' menu system
     Public Sub showCredits()
