@@ -35,7 +35,7 @@ Public Class classListBoxArray
         show_pointer()
         frmMain.lstOtherCOM.Items.Clear()
         err_string = "find botanical"
-        fill_otherCOM(CType(frmMain.lstCOM(iLC).SelectedItem, String))
+        fill_otherCOM(frmMain.lstCOM(iLC).SelectedItem)
         frmMain.lstBOTsome.Items.Clear()
         frmMain.txtShowFamily.Text = ""
         Exit Sub
