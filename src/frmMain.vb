@@ -360,7 +360,7 @@ err_handler:
 		'	 raw file for the master mode to work on
 		'----------------------------------------------------------------------------------------------------------------------------------------------------------------------------
 
-		Dim family_genera_pair_all(30000) As family_genera_pair
+		Dim family_genera_pair_all(kFAMILYMAX) As family_genera_pair
 		' The capacities are fixed: 30001 raw pairs, 4001 reduced pairs and 40001 lines. Larger
 		' inputs raise an index error, which goes to err_handler.
 		Dim family_genera_pair_all_reduced(4000) As family_genera_pair

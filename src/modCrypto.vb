@@ -4,7 +4,7 @@ Module modCrypto
         Dim reread() As Byte
         Dim a() As Byte
         Dim i As Integer, iFill As Integer
-        Dim arr2(200000) As String
+        Dim arr2(kARRAYMAX) As String
         Dim words() As String
 
         On Error GoTo err0
@@ -38,8 +38,8 @@ err0:
         Dim reread() As Byte
         Dim a() As Byte
         Dim i As Integer
-        Dim arr2(30000) As String
-        Dim arr3(30000) As String
+        Dim arr2(kFAMILYMAX) As String
+        Dim arr3(kFAMILYMAX) As String
         Dim words() As String
         Dim nchar As Integer, ngroups As Integer
         reread = My.Computer.FileSystem.ReadAllBytes(inpfilename)

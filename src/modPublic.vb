@@ -103,7 +103,7 @@ Module modPublic
     Public blockerflag As Boolean
     Public woodArray(5000) As arrayBOTCOM
     Public nfg_pair As Integer
-    Public fg_pair(30000) As family_genera_pair
+    Public fg_pair(kFAMILYMAX) As family_genera_pair
     Public log_stats(7) As Integer
 
     Public updateOption As update_options
