@@ -794,11 +794,7 @@ err_handler:
 
 		err_string = "searching for the family/genus pair"
 
-		Dim tempstr As String
-
-		tempstr = UCase(getFamily(lstBOTall.SelectedItem))
-
-		txtShowFamily.Text = tempstr
+		txtShowFamily.Text = UCase(getFamily(lstBOTall.SelectedItem))
 
 		If InStr(lstBOTall.SelectedItem, " ") Then 'the picked name has at least one space
 			If handle_synonyms(lstBOTall.SelectedItem) Then
@@ -835,11 +831,7 @@ err_handler:
 
 		err_string = "searching for the family/genus pair"
 
-		Dim tempstr As String
-
-		tempstr = UCase(getFamily(lstBOTsome.SelectedItem))
-
-		txtShowFamily.Text = tempstr
+		txtShowFamily.Text = UCase(getFamily(lstBOTsome.SelectedItem))
 
 		txtBOT.Text = lstBOTsome.SelectedItem 'fill the BOT second box with the current item
 
